@@ -189,6 +189,14 @@ Public Class Main
     Dim bFormDragging As Boolean = False
     Dim oPointClicked As Point
 
+    ''' <summary>
+    ''' Starts the drag that topPanel_MouseMove carries on from the point where the bar was grabbed.
+    ''' </summary>
+    Private Sub topPanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
+    End Sub
+
     Private Sub topPanel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles topPanel.MouseUp
         bFormDragging = False
     End Sub
