@@ -20,12 +20,13 @@ Public Class Part_MyTask
             ' lets RunTask restore the choice on the next load.
             If status = False Then
                 status = True
-                Timer1.Start()
+                If mytimetype = "0" Then Timer1.Start() Else Timer2.Start()
                 PictureBox1.Image = PictureBox1.InitialImage
                 Oledbhelper.ExeCUD("update mytimingtask set mystatus='1' where id=" & id)
 
             Else
                 Timer1.Stop()
+                Timer2.Stop()
                 status = False
                 Oledbhelper.ExeCUD("update mytimingtask set mystatus='0' where id=" & id)
                 PictureBox1.Image = PictureBox1.ErrorImage
@@ -79,13 +80,13 @@ Public Class Part_MyTask
             Else
                 mytip = "系统将于每天" & everytime
                 If weekselect = "012345" Then
-                    mytip = "系统将于每天(不包括周六）"
+                    mytip = "系统将于每天(不包括周六）" & everytime
                 End If
                 If weekselect = "123456" Then
-                    mytip = "系统将于每天(不包括周日）"
+                    mytip = "系统将于每天(不包括周日）" & everytime
                 End If
                 If weekselect = "12345" Then
-                    mytip = "系统将于每天(不包括周六日）"
+                    mytip = "系统将于每天(不包括周六日）" & everytime
                 End If
                 mytime = everytime
             End If
