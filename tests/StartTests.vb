@@ -7,7 +7,7 @@ Public Class StartTests
         Run(Sub()
                 Sql("delete from SoftLog")
                 Dim splash As SplashScreen1 = Forms().SplashScreen1
-                Raise(splash, "OnLoad")
+                Assert.Empty(MessagesOf(Sub() Raise(splash, "OnLoad")))
                 splash.Timer1.Enabled = False
                 Assert.Equal({1L, 2L}, Sql("select log_type from SoftLog order by ID").Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))))
                 Sql("update SoftLog set log_time=? where log_type=2", New Date(2000, 1, 1).ToString)
