@@ -51,7 +51,7 @@ Partial Class Part_MyTask
         Me.Label2.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.Label2.Location = New System.Drawing.Point(72, 13)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(607, 16)
+        Me.Label2.Size = New System.Drawing.Size(607, 24)
         Me.Label2.TabIndex = 4
         '
         'Timer1
@@ -63,7 +63,7 @@ Partial Class Part_MyTask
         Me.Label1.AutoEllipsis = True
         Me.Label1.Location = New System.Drawing.Point(121, 41)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(558, 12)
+        Me.Label1.Size = New System.Drawing.Size(558, 15)
         Me.Label1.TabIndex = 7
         Me.Label1.Text = "Label1"
         '
