@@ -23,9 +23,9 @@ Partial Class UserControl_Process
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader()
-        Me.ListView1 = New System.Windows.Forms.ListView()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
+        Me.ListView1 = New System.Windows.Forms.ListView()
         Me.SuspendLayout()
         '
         'ColumnHeader1
@@ -43,21 +43,9 @@ Partial Class UserControl_Process
         Me.ColumnHeader3.Text = "内存(KB)"
         Me.ColumnHeader3.Width = 150
         '
-        'ListView1
-        '
-        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3})
-        Me.ListView1.FullRowSelect = True
-        Me.ListView1.MultiSelect = False
-        Me.ListView1.View = System.Windows.Forms.View.Details
-        Me.ListView1.TabIndex = 0
-        Me.ListView1.Location = New System.Drawing.Point(10, 10)
-        Me.ListView1.Size = New System.Drawing.Size(876, 400)
-        Me.ListView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ListView1.Name = "ListView1"
-        '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(10, 418)
+        Me.Button1.Location = New System.Drawing.Point(10, 8)
         Me.Button1.Size = New System.Drawing.Size(75, 25)
         Me.Button1.TabIndex = 1
         Me.Button1.Text = "刷新"
@@ -66,20 +54,32 @@ Partial Class UserControl_Process
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(100, 418)
+        Me.Button2.Location = New System.Drawing.Point(100, 8)
         Me.Button2.Size = New System.Drawing.Size(75, 25)
         Me.Button2.TabIndex = 2
         Me.Button2.Text = "结束进程"
         Me.Button2.UseVisualStyleBackColor = True
         Me.Button2.Name = "Button2"
         '
+        'ListView1
+        '
+        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3})
+        Me.ListView1.FullRowSelect = True
+        Me.ListView1.MultiSelect = False
+        Me.ListView1.View = System.Windows.Forms.View.Details
+        Me.ListView1.TabIndex = 0
+        Me.ListView1.Location = New System.Drawing.Point(10, 40)
+        Me.ListView1.Size = New System.Drawing.Size(876, 340)
+        Me.ListView1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ListView1.Name = "ListView1"
+        '
         'UserControl_Process
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.ListView1)
         Me.Size = New System.Drawing.Size(896, 450)
         Me.Name = "UserControl_Process"
         Me.ResumeLayout(False)
@@ -89,8 +89,8 @@ Partial Class UserControl_Process
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
 
 End Class

@@ -48,7 +48,9 @@ Partial Class UserControl_SystemLog
         Me.ListView1.MultiSelect = False
         Me.ListView1.View = System.Windows.Forms.View.Details
         Me.ListView1.TabIndex = 0
-        Me.ListView1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ListView1.Location = New System.Drawing.Point(10, 10)
+        Me.ListView1.Size = New System.Drawing.Size(876, 370)
+        Me.ListView1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ListView1.Name = "ListView1"
         '
         'UserControl_SystemLog

@@ -35,10 +35,10 @@ Partial Class UserControl_myTimingTask
         '
         'Panel1
         '
-        Me.Panel1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Panel1.AutoScroll = True
         Me.Panel1.Location = New System.Drawing.Point(0, 40)
-        Me.Panel1.Size = New System.Drawing.Size(896, 410)
+        Me.Panel1.Size = New System.Drawing.Size(896, 340)
         Me.Panel1.TabIndex = 1
         Me.Panel1.Name = "Panel1"
         '
