@@ -53,7 +53,6 @@ Public Class UserControl_TimingTask
     End Sub
 
     Private Sub Save()
-        If ComboBox1.SelectedIndex < 0 Then ComboBox1.SelectedIndex = 0
         Oledbhelper.ExeCUD("insert or replace into systimingtask(id,action,timetype,tasktime,status) values (1,?,?,?,?)",
                            actions(ComboBox1.SelectedIndex), If(RadioButton1.Checked, "0", "1"), DateTimePicker1.Value.ToString, If(Timer1.Enabled, "1", "0"))
         ShowState()
