@@ -20,12 +20,16 @@ Public Class UserControl_SystemLog
         Return starts
     End Function
 
+    ''' <summary>A length of time in hours and minutes, as the pages show it.</summary>
+    Public Shared Function HoursAndMinutes(ByVal span As TimeSpan) As String
+        Return Int(span.TotalHours) & "小时" & span.Minutes & "分钟"
+    End Function
+
     Private Sub UserControl_SystemLog_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Exit Sub
         ListView1.Items.Clear()
         For Each start As Date() In GetStarts()
-            Dim span As TimeSpan = start(1) - start(0)
-            ListView1.Items.Add(New ListViewItem({start(0).ToString, start(1).ToString, Int(span.TotalHours) & "小时" & span.Minutes & "分钟"}))
+            ListView1.Items.Add(New ListViewItem({start(0).ToString, start(1).ToString, HoursAndMinutes(start(1) - start(0))}))
         Next
     End Sub
 End Class

@@ -36,7 +36,7 @@ Public Class UserControl_TimingTask
         For Each start As Date() In UserControl_SystemLog.GetStarts()
             If start(0).Date = Today Then total += start(1) - start(0)
         Next
-        Label2.Text = "今日已使用：" & Int(total.TotalHours) & "小时" & total.Minutes & "分钟"
+        Label2.Text = "今日已使用：" & UserControl_SystemLog.HoursAndMinutes(total)
     End Sub
 
     Private Sub UserControl_TimingTask_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
