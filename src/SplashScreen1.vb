@@ -251,6 +251,7 @@ Public NotInheritable Class SplashScreen1
 
 
             Dim blj As Boolean = UnRegisterHotKey(Me.Handle, 9)
+            NotifyIcon1.Dispose()
         Catch ex As Exception
 
         End Try

@@ -46,6 +46,27 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Sub TrayExitNeedsThePasswordAndDisposesTheTrayIconAsItCloses()
+        Run(Sub()
+                Sql("update Admin set status='1',pass='secret' where p_id='1'")
+                Dim splash As New SplashScreen1
+                splash.Show()
+                splash.Timer1.Enabled = False
+                Dim iconDisposed As Boolean = False
+                Dim disposedWhenClosed As Boolean = False
+                AddHandler splash.NotifyIcon1.Disposed, Sub() iconDisposed = True
+                AddHandler splash.FormClosed, Sub() disposedWhenClosed = iconDisposed
+                Assert.Equal({"输入的密码错误！"}, MessagesOf(Sub() Click(splash.退出ToolStripMenuItem), "wrong"))
+                Assert.True(splash.Visible)
+                Assert.Equal({"密码正确，成功退出！"}, MessagesOf(Sub() Click(splash.退出ToolStripMenuItem), "secret"))
+                Assert.False(splash.Visible)
+                ' Mono's NotifyIcon touches X from its finalizer once the message loop has ended.
+                Assert.True(disposedWhenClosed)
+                ResetAdmin()
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub MenuIconShowsItsPageAndHidesTheOthers()
         Run(Sub()
                 Dim main As Main = Forms().Main

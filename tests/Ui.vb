@@ -10,6 +10,7 @@ Imports System.Threading
 Module Ui
     Private host As Control
     Private ReadOnly messages As New List(Of String)
+    Private answer As String
 
     Sub New()
         ' The thread must not touch this module's fields before this constructor ends.
@@ -72,9 +73,10 @@ Module Ui
         Return True
     End Function
 
-    ''' <summary>The texts of the message boxes shown while the action ran.</summary>
-    Function MessagesOf(ByVal action As Action) As List(Of String)
+    ''' <summary>The texts of the message boxes shown while the action ran; an input box gets the answer.</summary>
+    Function MessagesOf(ByVal action As Action, Optional ByVal input As String = Nothing) As List(Of String)
         messages.Clear()
+        answer = input
         action()
         Return New List(Of String)(messages)
     End Function
@@ -84,6 +86,10 @@ Module Ui
             If f.GetType().Name = "MessageBoxForm" Then
                 messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
                 f.Close()
+            ElseIf f.GetType() Is GetType(Form) AndAlso f.Modal AndAlso answer IsNot Nothing Then
+                ' Mono's InputBox is a plain modal Form with one TextBox and an OK button.
+                f.Controls.OfType(Of TextBox)().Single().Text = answer
+                f.AcceptButton.PerformClick()
             End If
         Next
     End Sub
