@@ -161,7 +161,7 @@ Public Class Part_MyTask
                     Shell(mytaskshell, AppWinStyle.NormalFocus)
                 End If
                 If mytaskstart.Trim.Length > 0 Then
-                    Process.Start(mytaskstart)
+                    Process.Start("explorer.exe", """" & mytaskstart & """")
                 End If
                 ' With one-second ticks the match would repeat for the rest of the minute; a 60000
                 ' ms interval moves the next tick past it.
@@ -212,7 +212,7 @@ Public Class Part_MyTask
                     Shell(mytaskshell, AppWinStyle.NormalFocus)
                 End If
                 If mytaskstart.Trim.Length > 0 Then
-                    Process.Start(mytaskstart)
+                    Process.Start("explorer.exe", """" & mytaskstart & """")
                 End If
                 Timer2.Interval = 60000
                 If mydsctype <> "0" Then

@@ -62,6 +62,28 @@ Public Class MyTaskTests
     End Sub
 
     <Fact>
+    Sub DailyWebPageTaskOpensItsPageThroughExplorerAndShowsItsNotice()
+        ' xdg-open hands a URL to $BROWSER; no browser is to be left running.
+        Environment.SetEnvironmentVariable("BROWSER", "true")
+        AwayFromMinuteEnd()
+        Run(Sub()
+                Dim log As String = IO.Path.Combine(Environment.CurrentDirectory, "explorer.log")
+                IO.File.Delete(log)
+                Sql("delete from mytimingtask")
+                Sql(Insert, "1", Now.ToString, Now.ToString, "3", "http://localhost:9/page?a=1&b=2", "", "1", "")
+                Forms().Main.UserControl_myTimingTask1.Reflash()
+                Dim part As Part_MyTask = Assert.Single(Rows())
+                Raise(part.Timer2, "OnTick")
+                Assert.True(WaitFor(Function() IO.File.Exists(log) AndAlso IO.File.ReadAllText(log).Contains(" http://localhost:9/page?a=1&b=2" & vbLf)))
+                Assert.Equal(60000, part.Timer2.Interval)
+                Assert.True(Forms().ButtomDialog.Visible)
+                Forms().ButtomDialog = Nothing
+                Sql("delete from mytimingtask")
+                Forms().Main.UserControl_myTimingTask1.Reflash()
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub EmptyCommandIsRefusedAndNothingSaved()
         Run(Sub()
                 Sql("delete from mytimingtask")
