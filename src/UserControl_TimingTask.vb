@@ -75,8 +75,9 @@ Public Class UserControl_TimingTask
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim t As Date = DateTimePicker1.Value
         If Now.Hour <> t.Hour Or Now.Minute <> t.Minute Or (RadioButton1.Checked And Now.Date <> t.Date) Then Exit Sub
-        If ranMinute = Now.ToString("yyyyMMddHHmm") Then Exit Sub
-        ranMinute = Now.ToString("yyyyMMddHHmm")
+        Dim minute As String = Now.ToString("yyyyMMddHHmm")
+        If ranMinute = minute Then Exit Sub
+        ranMinute = minute
         Dim action As String = actions(ComboBox1.SelectedIndex)
         Dim pass1 As New BasePass
         If action = "l" Then
