@@ -91,6 +91,8 @@ Public Class Part_MyTask
                 mytime = everytime
             End If
             Dim mytasktype As String = ""
+            mytaskstart = ""
+            Me.mytaskshell = ""
             If tasktype = "1" Then
                 ' The hidden PictureBox2 and PictureBox3 only hold icons; their Image and
                 ' InitialImage give the four task-type pictures.
@@ -130,12 +132,14 @@ Public Class Part_MyTask
                 If mytimetype = "0" Then
                     status = True
                     PictureBox1.Image = PictureBox1.InitialImage
+                    Timer2.Stop()
                     Timer1.Start()
                     Exit Sub
                 Else
 
                     status = True
                     PictureBox1.Image = PictureBox1.InitialImage
+                    Timer1.Stop()
                     Timer2.Start()
 
                 End If

@@ -9,7 +9,7 @@ Public Class md5base
     ''' <remarks></remarks>
     Public Shared Function GetMD5Hash(ByVal input As String) As String
         Dim md5Hasher As System.Security.Cryptography.MD5 = New MD5CryptoServiceProvider()
-        Dim data As Byte() = md5Hasher.ComputeHash(Text.Encoding.Default.GetBytes(input), 0, input.Length)
+        Dim data As Byte() = md5Hasher.ComputeHash(Text.Encoding.Default.GetBytes(input))
         Dim tempChar(data.Length - 1) As Char
         Array.Copy(data, tempChar, data.Length)
         Return New String(tempChar)
