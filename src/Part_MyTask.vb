@@ -1,6 +1,3 @@
-Imports System.Data.OleDb
-Imports System.Management
-Imports NETCONLib
 Imports DataBaseClassLibrary
 Public Class Part_MyTask
     Public status As Boolean
