@@ -12,7 +12,6 @@ Public Class Part_MyTask
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         Try
 
-            Dim i As Integer = 1
             ' InitialImage shows the on state and ErrorImage the off state; the saved mystatus
             ' lets RunTask restore the choice on the next load.
             If status = False Then
@@ -28,11 +27,6 @@ Public Class Part_MyTask
                 Oledbhelper.ExeCUD("update mytimingtask set mystatus='0' where id=" & id)
                 PictureBox1.Image = PictureBox1.ErrorImage
             End If
-            Dim str As String = "0"
-            If status = True Then
-                str = "1"
-            End If
-
         Catch ex As Exception
 
         End Try
@@ -125,7 +119,7 @@ Public Class Part_MyTask
             ToolTip1.SetToolTip(Label2, Label2.Text)
             ' Type "0" tasks use Timer1, which checks the full date; daily tasks use Timer2. A
             ' disabled task stops both.
-            If dt.Rows(0).Item(12).ToString = "1" Then
+            If mystatus = "1" Then
                 If mytimetype = "0" Then
                     status = True
                     PictureBox1.Image = PictureBox1.InitialImage
@@ -157,7 +151,7 @@ Public Class Part_MyTask
             ' A match holds on every tick inside the target minute, so the interval is raised to a
             ' minute after firing to keep the task from running again in that minute. Nothing runs
             ' if no tick lands in that minute.
-            If Now.Year = mytime.Year And Now.Month = mytime.Month And Now.Day = mytime.Day And Now.Hour = mytime.Hour And Now.Minute = mytime.Minute And Now.Second = Now.Second Then
+            If Now.Year = mytime.Year And Now.Month = mytime.Month And Now.Day = mytime.Day And Now.Hour = mytime.Hour And Now.Minute = mytime.Minute Then
                 If mytaskshell.Trim.Length > 0 Then
                     Shell(mytaskshell, AppWinStyle.NormalFocus)
                 End If
@@ -208,7 +202,7 @@ Public Class Part_MyTask
 
             ' Only the hour and minute of mytime are compared, so the date stored with a daily
             ' time is ignored.
-            If Now.Hour = mytime.Hour And Now.Minute = mytime.Minute And Now.Second = Now.Second Then
+            If Now.Hour = mytime.Hour And Now.Minute = mytime.Minute Then
                 If mytaskshell.Trim.Length > 0 Then
                     Shell(mytaskshell, AppWinStyle.NormalFocus)
                 End If
