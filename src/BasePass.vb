@@ -3,7 +3,6 @@ Imports DataBaseClassLibrary
 Public Class BasePass
 
     Public Function isneedpass() As Boolean
-        Dim flag As Boolean = False
         Dim sr As String = Oledbhelper.ExeOnlyOne("select status from Admin where p_id='1'")
         If sr = "1" Then
             Return True
@@ -13,7 +12,6 @@ Public Class BasePass
     End Function
 
     Public Function ispassright(ByVal pass As String) As Boolean
-        Dim flag As Boolean = False
         ' Doubling apostrophes keeps the password inside the SQL string literal; a match in any
         ' Admin row counts, not only p_id 1.
         Dim dt As DataTable = Oledbhelper.ExeAll("select * from Admin where pass='" + Replace(pass, "'", "''") + "'")
@@ -25,7 +23,6 @@ Public Class BasePass
     End Function
 
     Public Function isShowMain() As Boolean
-        Dim flag As Boolean = False
         Dim sr As String = Oledbhelper.ExeOnlyOne("select showMain from Admin where p_id='1'")
         ' Unlike the other flags, showMain is inverted: "0" means show, and any other value means
         ' hide.
@@ -36,7 +33,6 @@ Public Class BasePass
         End If
     End Function
     Public Function isShowShutdown() As Boolean
-        Dim flag As Boolean = False
         Dim sr As String = Oledbhelper.ExeOnlyOne("select showShutdown from Admin where p_id='1'")
         If sr = "1" Then
             Return True

@@ -10,13 +10,11 @@ Public Class BaseTime
         Dim objSearcher As New ManagementObjectSearcher(ObjScope, strQuery)
         Dim collection As ManagementObjectCollection = objSearcher.Get
         Dim strName As String = ""
-        Dim strRow() As String
 
         ' Only the last object's MOF text is kept. With no objects, strName stays empty and the
         ' Substring calls below throw.
         For Each obj As ManagementObject In collection
-            strName = obj.GetText((TextFormat.Mof))
-            strRow = {""}
+            strName = obj.GetText(TextFormat.Mof)
         Next
 
         If info = "1" Then
