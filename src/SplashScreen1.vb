@@ -23,10 +23,10 @@ Public NotInheritable Class SplashScreen1
 
             Dim i As Integer = 0
 
-            Dim ym As Process
-            Dim pr As Process() = Process.GetProcesses
-            For Each ym In pr
-                If ym.ProcessName = "veldeVex" Then
+            Dim proc As Process
+            Dim processes As Process() = Process.GetProcesses
+            For Each proc In processes
+                If proc.ProcessName = "veldeVex" Then
                     i += 1
                 End If
             Next
@@ -250,7 +250,7 @@ Public NotInheritable Class SplashScreen1
         Try
 
 
-            Dim blj As Boolean = UnRegisterHotKey(Me.Handle, 9)
+            UnRegisterHotKey(Me.Handle, 9)
             NotifyIcon1.Dispose()
         Catch ex As Exception
 

@@ -182,7 +182,6 @@ Public Class Main
 
 
     'Declares the form-level variables.  
-    Dim oOriginalRegion As Region = Nothing
     ''' <summary>
     ''' Only while this is True does MouseMove drag the window; MouseUp clears it.
     ''' </summary>
